@@ -9,7 +9,12 @@ Public Class Form2
     Private zeile As Integer
     Private schrift As New Font(FontFamily.GenericMonospace, 10.0!)
 
+    ''' <summary>
+    ''' Under Mono the preview leaves its own controller on the document, so the printer's is set
+    ''' again before printing.
+    ''' </summary>
     Private Sub ButtonDrucken_Click(sender As Object, e As EventArgs) Handles ButtonDrucken.Click
+        PrintDocument1.PrintController = New Printing.StandardPrintController()
         PrintDocument1.Print()
     End Sub
 
@@ -27,7 +32,7 @@ Public Class Form2
         zeilen.Add("")
         zeilen.Add("Name: " & Form1.TextBoxNam.Text & ", Vorname: " & Form1.TextBoxVor.Text & ", Klasse: " & Form1.TextBoxKla.Text)
         zeilen.Add("")
-        zeilen.Add("Fach".PadRight(20) & "Rolle 1.Sem 2.Sem 3.Sem 4.Sem  JWS")
+        zeilen.Add("Fach".PadRight(20) & "Rolle 1.Sem 2.Sem 3.Sem 4.Sem   JWS")
         For i = 1 To Form1.anzahlCo
             semester = ""
             For s = 1 To 4
@@ -69,20 +74,28 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Long lines wrap within the margins. Lines that don't fit go on the next page, and each page
+    ''' The printed page is laid out in points, since Mono's printer graphics drop text that lies
+    ''' beyond the page's size in points in other units; the preview keeps its 1/100 inch. Long
+    ''' lines wrap within the margins, lines that don't fit go on the next page, and each page
     ''' carries its number from Form1.pagecounter.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim y As Single = e.MarginBounds.Top
+        Dim mass As Single = 1
+        If Not PrintDocument1.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            mass = 0.72!
+        End If
+        Dim rand As New RectangleF(e.MarginBounds.X * mass, e.MarginBounds.Y * mass, e.MarginBounds.Width * mass, e.MarginBounds.Height * mass)
+        Dim y As Single = rand.Top
         Dim hoehe As Single
         Form1.pagecounter += 1
-        e.Graphics.DrawString("Seite " & Form1.pagecounter, schrift, Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Bottom)
+        e.Graphics.DrawString("Seite " & Form1.pagecounter, schrift, Brushes.Black, rand.Left, rand.Bottom)
         Do While zeile < zeilen.Count
-            hoehe = e.Graphics.MeasureString(zeilen(zeile) & " ", schrift, e.MarginBounds.Width).Height
-            If y + hoehe > e.MarginBounds.Bottom Then
+            hoehe = e.Graphics.MeasureString(zeilen(zeile) & " ", schrift, rand.Width).Height
+            If y + hoehe > rand.Bottom Then
                 Exit Do
             End If
-            e.Graphics.DrawString(zeilen(zeile), schrift, Brushes.Black, New RectangleF(e.MarginBounds.Left, y, e.MarginBounds.Width, hoehe))
+            e.Graphics.DrawString(zeilen(zeile), schrift, Brushes.Black, New RectangleF(rand.Left, y, rand.Width, rand.Bottom - y))
             y += hoehe
             zeile += 1
         Loop
