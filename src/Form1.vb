@@ -692,24 +692,24 @@ Public Class Form1
         End If
         ' This applies when row 10 (GE) has any role and row 9 (PW) lacks semester 3 or 4. Four
         ' semesters of GEO (row 11) or PL (row 12) cover it, with a hint if that subject has no
-        ' role.
+        ' role: SelectedIndex -1 for a combo never set, 0 for the empty item.
         If (comboBoxes(10).Text = "LF" Or comboBoxes(10).Text = "3. PF" Or comboBoxes(10).Text = "4. PF" Or comboBoxes(10).Text = "5. PK") And (Not checkBoxes(35).Checked Or Not checkBoxes(36).Checked) Then
             If Val(textBoxes(11).Text) < 6 And Val(textBoxes(12).Text) < 6 Then
                 art = "Fehler:"
                 meldung = "Es müssen zwei Pflichtkurse in Politikwissenschaft (3/4) belegt werden!"
                 fehler += 1
                 TextBoxLError.Text &= vbCrLf & art & "  " & meldung
-            ElseIf Val(textBoxes(11).Text) = 6 And comboBoxes(11).SelectedIndex = 0 And Val(textBoxes(12).Text) < 6 Then
+            ElseIf Val(textBoxes(11).Text) = 6 And comboBoxes(11).SelectedIndex <= 0 And Val(textBoxes(12).Text) < 6 Then
                 art = "Hinweis:"
                 meldung = "Falls Geografie abgewählt wird, muss Politikwissenschaft (3/4) belegt werden!"
                 TextBoxLError.Text &= vbCrLf & art & "  " & meldung
-            ElseIf Val(textBoxes(12).Text) = 6 And comboBoxes(12).SelectedIndex = 0 And Val(textBoxes(11).Text) < 6 Then
+            ElseIf Val(textBoxes(12).Text) = 6 And comboBoxes(12).SelectedIndex <= 0 And Val(textBoxes(11).Text) < 6 Then
                 art = "Hinweis:"
                 meldung = "Falls Philosophie abgewählt wird, muss Politikwissenschaft (3/4) belegt werden!"
                 TextBoxLError.Text &= vbCrLf & art & "  " & meldung
             End If
         End If
-        If (comboBoxes(10).Text = "LF" Or comboBoxes(10).Text = "3. PF" Or comboBoxes(10).Text = "4. PF" Or comboBoxes(10).Text = "5. PK") AndAlso Val(textBoxes(9).Text) = 6 AndAlso comboBoxes(9).SelectedIndex = 0 AndAlso Val(textBoxes(11).Text) < 6 AndAlso Val(textBoxes(12).Text) < 6 Then
+        If (comboBoxes(10).Text = "LF" Or comboBoxes(10).Text = "3. PF" Or comboBoxes(10).Text = "4. PF" Or comboBoxes(10).Text = "5. PK") AndAlso Val(textBoxes(9).Text) = 6 AndAlso comboBoxes(9).SelectedIndex <= 0 AndAlso Val(textBoxes(11).Text) < 6 AndAlso Val(textBoxes(12).Text) < 6 Then
             art = "Hinweis:"
             meldung = "Politikwissenschaft (3/4) kann nicht abgewählt werden!"
             TextBoxLError.Text &= vbCrLf & art & "  " & meldung
