@@ -403,6 +403,8 @@ Public Class Form1
         If LKontrolle = True Then
             If TextBoxNam.Text <> "Bitte Namen eingeben!" And TextBoxNam.Text <> "" And TextBoxVor.Text <> "" And TextBoxKla.Text <> "" Then
                 Form2.Show()
+                ' Show() leaves an open Form2 as it is, so its preview is drawn again from the current plan.
+                Form2.PrintPreviewControl1.InvalidatePreview()
             Else
                 Dim C6 = 48
                 Dim Meldung7 = MsgBox("Bitte geben Sie Ihre Daten (Name, Vorname, Klasse) ein!", C6, "Achtung!")

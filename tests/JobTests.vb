@@ -105,6 +105,7 @@ Public Class JobTests
         Teil(Of TextBox)("TextBoxKla").Text = "11b"
         Klick("ButtonLDruck")
         Assert.Empty(Meldungen)
+        Application.DoEvents()
         Dim druck As Form = Formulare.Form2
         Assert.True(druck.Visible)
 
@@ -128,5 +129,11 @@ Public Class JobTests
         Assert.Matches("GEO +X +X +X +X +6", text)
         Assert.Matches("MU +X +X +- +- +3", text)
         Assert.Contains("Jahreswochenstunden gesamt: 66", text)
+
+        Teil(Of TextBox)("TextBoxVor").Text = "Erik"
+        Kontrolle()
+        Klick("ButtonLDruck")
+        Application.DoEvents()
+        Assert.Contains("Name: Mustermann, Vorname: Erik, Klasse: 11b", CType(druck.GetType().GetField("zeilen", Versteckt).GetValue(druck), List(Of String)))
     End Sub
 End Class
