@@ -399,19 +399,17 @@ Public Class Form1
     End Sub
     Private Sub ButtonLDruck_Click(sender As Object, e As EventArgs) Handles ButtonLDruck.Click
         ' Printing needs a passing check since the last change, plus a name that isn't the prompt
-        ' text, a first name and a class. The value 48 is MsgBoxStyle.Exclamation.
+        ' text, a first name and a class.
         If LKontrolle = True Then
             If TextBoxNam.Text <> "Bitte Namen eingeben!" And TextBoxNam.Text <> "" And TextBoxVor.Text <> "" And TextBoxKla.Text <> "" Then
                 Form2.Show()
                 ' Show() leaves an open Form2 as it is, so its preview is drawn again from the current plan.
                 Form2.PrintPreviewControl1.InvalidatePreview()
             Else
-                Dim C6 = 48
-                Dim Meldung7 = MsgBox("Bitte geben Sie Ihre Daten (Name, Vorname, Klasse) ein!", C6, "Achtung!")
+                MsgBox("Bitte geben Sie Ihre Daten (Name, Vorname, Klasse) ein!", MsgBoxStyle.Exclamation, "Achtung!")
             End If
         Else
-            Dim C6 = 48
-            Dim Meldung7 = MsgBox("Bitte überprüfen Sie Ihre Planung zunächst mit dem Kontrollknopf!", C6, "Achtung!")
+            MsgBox("Bitte überprüfen Sie Ihre Planung zunächst mit dem Kontrollknopf!", MsgBoxStyle.Exclamation, "Achtung!")
         End If
     End Sub
 
