@@ -292,7 +292,7 @@ Public Class Form1
         For j = 0 To 3
             SumSemNachWo(j) = 0
         Next
-        For i = 1 To 26
+        For i = 1 To anzahlCo
             If i <> 18 And i <> 19 Then
                 ' Rows 20–26 have hidden combos with empty Text, so they take the 1.5 branch.
                 If comboBoxes(i).Text = "LF" Then
